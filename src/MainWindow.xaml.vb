@@ -553,7 +553,7 @@ Class MainWindow
                     Dim ID_Evento As Integer = Evento.Row.ItemArray(0).ToString
 
                     ConfigDataSetTimerTableAdapter.Add_Timer(ID_Evento, Me.Txt_Relatore.Text, Me.Txt_Ore.Text, Me.Txt_Minuti.Text, Me.Txt_Secondi.Text)
-                    ConfigDataSetTimerTableAdapter.Fill(ConfigDataSet.Timer)
+                    ConfigDataSetTimerTableAdapter.TimerCorrenti_Fill(ConfigDataSet.Timer, ID_Evento)
                     Dim TimerViewSource As System.Windows.Data.CollectionViewSource = CType(Me.FindResource("TimerViewSource"), System.Windows.Data.CollectionViewSource)
                     TimerViewSource.View.MoveCurrentToLast()
                     Me.Txt_Relatore.Text = ""
@@ -582,7 +582,7 @@ Class MainWindow
 
                 Try
                     ConfgDataSetTimerTableAdapter.ModificaTimer(Me.Txt_Relatore.Text, Me.Txt_Ore.Text, Me.Txt_Minuti.Text, Me.Txt_Secondi.Text, ID_Timer)
-                    ConfgDataSetTimerTableAdapter.Fill(ConfigDataSet.Timer)
+                    ConfgDataSetTimerTableAdapter.TimerCorrenti_Fill(ConfigDataSet.Timer, Timer.Row.ItemArray(1))
                     Me.Txt_Relatore.Text = ""
                     Me.Txt_Ore.Text = ""
                     Me.Txt_Minuti.Text = ""
@@ -631,7 +631,7 @@ Class MainWindow
 
         Try
             ConfigDataSetTimerTableAdapter.EliminaTimer(Timer_ID)
-            ConfigDataSetTimerTableAdapter.Fill(ConfigDataSet.Timer)
+            ConfigDataSetTimerTableAdapter.TimerCorrenti_Fill(ConfigDataSet.Timer, Timer.Row.ItemArray(1))
             ' An empty grid gives -1, which clears the selection. Otherwise the last row is
             ' selected.
             If Me.TimerDataGrid.Items.Count >= 0 Then
@@ -720,9 +720,9 @@ Class MainWindow
                         Secondi_S = C.Row.ItemArray(5).ToString
 
                         Timer.Spostamento(ID_Timer_E, Relatore_E, Ore_E, Minuti_E, Secondi_E, ID_S)
-                        Timer.Fill(ConfigDataSet.Timer)
+                        Timer.TimerCorrenti_Fill(ConfigDataSet.Timer, ID_Timer_E)
                         Timer.Spostamento(ID_Timer_E, Relatore_S, Ore_S, Minuti_S, Secondi_S, ID_E)
-                        Timer.Fill(ConfigDataSet.Timer)
+                        Timer.TimerCorrenti_Fill(ConfigDataSet.Timer, ID_Timer_E)
 
                         Me.TimerDataGrid.SelectedIndex = Temp
                     Catch ex As Exception
@@ -784,9 +784,9 @@ Class MainWindow
                         Secondi_S = C.Row.ItemArray(5).ToString
 
                         Timer.Spostamento(ID_Timer_E, Relatore_E, Ore_E, Minuti_E, Secondi_E, ID_S)
-                        Timer.Fill(ConfigDataSet.Timer)
+                        Timer.TimerCorrenti_Fill(ConfigDataSet.Timer, ID_Timer_E)
                         Timer.Spostamento(ID_Timer_E, Relatore_S, Ore_S, Minuti_S, Secondi_S, ID_E)
-                        Timer.Fill(ConfigDataSet.Timer)
+                        Timer.TimerCorrenti_Fill(ConfigDataSet.Timer, ID_Timer_E)
 
                         Me.TimerDataGrid.SelectedIndex = Temp
                     Catch ex As Exception
