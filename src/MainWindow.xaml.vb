@@ -304,6 +304,7 @@ Class MainWindow
         ' selected row or repeating the event and timer checks.
         If Me.InPausa = True Then
             TimerStartFromPause()
+            DisegnaTimer()
             Me.Btn_Pause.IsEnabled = True
             Me.Btn_Pause.IsChecked = False
             Me.Btn_Stop.IsEnabled = True
@@ -366,6 +367,7 @@ Class MainWindow
         ' End time is now plus the full run length. Pausing and resuming recompute it from the
         ' remaining time, so it moves later.
         Me.Lbl_OraFine.Content = (Now.Add(FinePrevista)).Hour & ":" & (Now.Add(FinePrevista)).Minute
+        DisegnaTimer()
 
         ControlliAbilitati(False)
 
