@@ -820,15 +820,15 @@ Class MainWindow
         Dim A As Integer = Rosso(Me.Attuale)
 
         Select Case A
-            ' Txt_Red is in minutes and must hold an integer for CInt. A value of 2 turns the
+            ' Txt_Red is in minutes, and an empty box counts as 0. A value of 2 turns the
             ' digits red once 120 seconds or fewer remain. The two cases cover every value, so
             ' exactly one colour is drawn per tick.
-            Case Is > CInt(Me.Txt_Red.Text) * 60 'CIOÈ SE IL TEMPO RIMASTO È MAGGIORE DELL'UNITÀ RELATIVA AL ROSSO
+            Case Is > Val(Me.Txt_Red.Text) * 60 'CIOÈ SE IL TEMPO RIMASTO È MAGGIORE DELL'UNITÀ RELATIVA AL ROSSO
 
                 AvanzamentoAnteprima(Ore(Me.Attuale), Minuti(Me.Attuale), Secondi(Me.Attuale), Now.Hour.ToString & ":" & Now.Minute.ToString, "Verde")
                 AvanzamentoTimer(Ore(Me.Attuale), Minuti(Me.Attuale), Secondi(Me.Attuale), Now.Hour.ToString & ":" & Now.Minute.ToString, "Verde")
 
-            Case Is <= CInt(Me.Txt_Red.Text) * 60 'CIOÈ SE IL TEMPO RIMASTO È È MINORE O UGUALE ALL'UNITÀ RELATIVA AL ROSSO
+            Case Is <= Val(Me.Txt_Red.Text) * 60 'CIOÈ SE IL TEMPO RIMASTO È È MINORE O UGUALE ALL'UNITÀ RELATIVA AL ROSSO
 
                 AvanzamentoAnteprima(Ore(Me.Attuale), Minuti(Me.Attuale), Secondi(Me.Attuale), Now.Hour.ToString & ":" & Now.Minute.ToString, "Rosso")
                 AvanzamentoTimer(Ore(Me.Attuale), Minuti(Me.Attuale), Secondi(Me.Attuale), Now.Hour.ToString & ":" & Now.Minute.ToString, "Rosso")
