@@ -469,13 +469,14 @@ Class MainWindow
         Dim ConfigDataSet As ConfigDataSet = CType(Me.FindResource("ConfigDataSet"), ConfigDataSet)
         Dim Timer As New ConfigDataSetTableAdapters.TimerTableAdapter
         Try
-            ' AddedItems is empty when the selection is cleared. The resulting exception is
-            ' swallowed and the timer table keeps its previous rows.
+            ' AddedItems is empty when the selection is cleared. The resulting exception empties
+            ' the timer table, so no other event's timers stay in the grid.
             Dim Evento As DataRowView = e.AddedItems(0)
             Timer.TimerCorrenti_Fill(ConfigDataSet.Timer, CType(Evento.Row.ItemArray(0).ToString, Integer))
             Dim TimerViewSource As System.Windows.Data.CollectionViewSource = CType(Me.FindResource("TimerViewSource"), System.Windows.Data.CollectionViewSource)
             TimerViewSource.View.MoveCurrentToFirst()
         Catch ex As Exception
+            ConfigDataSet.Timer.Clear()
         End Try
 
     End Sub
