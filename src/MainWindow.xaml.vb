@@ -67,7 +67,7 @@ Class MainWindow
         Me.Durata = Pausa
         Me.Crescente = 0
         Me.FinePrevista = New TimeSpan(0, 0, Durata)
-        Me.Lbl_OraFine.Content = (Now.Add(FinePrevista)).Hour.ToString & ":" & (Now.Add(FinePrevista)).Minute.ToString
+        Me.Lbl_OraFine.Content = (Now.Add(FinePrevista)).Hour.ToString & ":" & (Now.Add(FinePrevista)).Minute.ToString("00")
         Me.TimerCorrente.Start()
     End Sub
 
@@ -253,9 +253,9 @@ Class MainWindow
 
         Me.Lbl_RelatoreAttuale_Wrap.Text = "Relatore Attuale"
         Me.Lbl_RelatoreSuccessivo.Text = "Relatore Successivo"
-        Me.Lbl_OraInizio.Content = Now.Hour.ToString & ":" & Now.Minute.ToString
-        Me.Lbl_OraFine.Content = Now.Hour.ToString & ":" & Now.Minute.ToString
-        Me.Lbl_OraAttuale.Content = Now.Hour.ToString & ":" & Now.Minute.ToString
+        Me.Lbl_OraInizio.Content = Now.Hour.ToString & ":" & Now.Minute.ToString("00")
+        Me.Lbl_OraFine.Content = Now.Hour.ToString & ":" & Now.Minute.ToString("00")
+        Me.Lbl_OraAttuale.Content = Now.Hour.ToString & ":" & Now.Minute.ToString("00")
 
         Result = CType(GetSetting(My.Application.Info.ProductName, "Settings", "Screen", "0"), Integer)
         ' A saved index past the last screen is reduced by one, which covers one monitor fewer
@@ -350,7 +350,7 @@ Class MainWindow
         Dim Minuti As Integer = Timer.Row.ItemArray(4).ToString
         Dim Secondi As Integer = Timer.Row.ItemArray(5).ToString
 
-        Me.Lbl_OraInizio.Content = DateAndTime.Now.Hour.ToString & "." & DateAndTime.Now.Minute.ToString
+        Me.Lbl_OraInizio.Content = DateAndTime.Now.Hour.ToString & "." & DateAndTime.Now.Minute.ToString("00")
 
         Me.Lbl_RelatoreAttuale_Wrap.Text = Timer.Row.ItemArray(2).ToString
         ' The next speaker is looked up only when the selected row is not the last one. The last
@@ -366,7 +366,7 @@ Class MainWindow
         Me.FinePrevista = New TimeSpan(0, 0, (Ore * 3600) + (Minuti * 60) + Secondi)
         ' End time is now plus the full run length. Pausing and resuming recompute it from the
         ' remaining time, so it moves later.
-        Me.Lbl_OraFine.Content = (Now.Add(FinePrevista)).Hour & ":" & (Now.Add(FinePrevista)).Minute
+        Me.Lbl_OraFine.Content = (Now.Add(FinePrevista)).Hour & ":" & (Now.Add(FinePrevista)).Minute.ToString("00")
         DisegnaTimer()
 
         ControlliAbilitati(False)
@@ -826,17 +826,17 @@ Class MainWindow
             ' exactly one colour is drawn per tick.
             Case Is > Val(Me.Txt_Red.Text) * 60 'CIOÈ SE IL TEMPO RIMASTO È MAGGIORE DELL'UNITÀ RELATIVA AL ROSSO
 
-                AvanzamentoAnteprima(Ore(Me.Attuale), Minuti(Me.Attuale), Secondi(Me.Attuale), Now.Hour.ToString & ":" & Now.Minute.ToString, "Verde")
-                AvanzamentoTimer(Ore(Me.Attuale), Minuti(Me.Attuale), Secondi(Me.Attuale), Now.Hour.ToString & ":" & Now.Minute.ToString, "Verde")
+                AvanzamentoAnteprima(Ore(Me.Attuale), Minuti(Me.Attuale), Secondi(Me.Attuale), Now.Hour.ToString & ":" & Now.Minute.ToString("00"), "Verde")
+                AvanzamentoTimer(Ore(Me.Attuale), Minuti(Me.Attuale), Secondi(Me.Attuale), Now.Hour.ToString & ":" & Now.Minute.ToString("00"), "Verde")
 
             Case Is <= Val(Me.Txt_Red.Text) * 60 'CIOÈ SE IL TEMPO RIMASTO È È MINORE O UGUALE ALL'UNITÀ RELATIVA AL ROSSO
 
-                AvanzamentoAnteprima(Ore(Me.Attuale), Minuti(Me.Attuale), Secondi(Me.Attuale), Now.Hour.ToString & ":" & Now.Minute.ToString, "Rosso")
-                AvanzamentoTimer(Ore(Me.Attuale), Minuti(Me.Attuale), Secondi(Me.Attuale), Now.Hour.ToString & ":" & Now.Minute.ToString, "Rosso")
+                AvanzamentoAnteprima(Ore(Me.Attuale), Minuti(Me.Attuale), Secondi(Me.Attuale), Now.Hour.ToString & ":" & Now.Minute.ToString("00"), "Rosso")
+                AvanzamentoTimer(Ore(Me.Attuale), Minuti(Me.Attuale), Secondi(Me.Attuale), Now.Hour.ToString & ":" & Now.Minute.ToString("00"), "Rosso")
 
         End Select
 
-        Me.Lbl_OraAttuale.Content = DateAndTime.Now.Hour & ":" & DateAndTime.Now.Minute
+        Me.Lbl_OraAttuale.Content = DateAndTime.Now.Hour & ":" & DateAndTime.Now.Minute.ToString("00")
 
     End Sub
 
