@@ -494,11 +494,7 @@ Class MainWindow
     ''' Disabling the panel reopens them all, including Btn_Start.
     ''' </summary>
     Private Sub AddPanel_IsEnabledChanged(sender As Object, e As DependencyPropertyChangedEventArgs) Handles AddPanel.IsEnabledChanged
-        Dim B As Boolean
-        Dim A As Boolean = Me.AddPanel.IsEnabled
-        B = True
-
-        Select Case A
+        Select Case Me.AddPanel.IsEnabled
             Case Is = True
                 Me.EventiComboBox.IsEnabled = False
                 Me.Btn_Add.IsEnabled = False
@@ -818,9 +814,7 @@ Class MainWindow
         Else
             TimerStop()
         End If
-        Dim A As Integer = Rosso(Me.Attuale)
-
-        Select Case A
+        Select Case Rosso(Me.Attuale)
             ' Txt_Red is in minutes, and an empty box counts as 0. A value of 2 turns the
             ' digits red once 120 seconds or fewer remain. The two cases cover every value, so
             ' exactly one colour is drawn per tick.
