@@ -17,7 +17,7 @@ Public Class CountDown
         End If
 
     End Sub
-    Private Sub Interface_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub CountDown_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.Key = Key.Escape Then
             Windows.Application.Current.MainWindow.FindName("Toggle_Timer").isChecked = False
         End If

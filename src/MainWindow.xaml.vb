@@ -572,7 +572,7 @@ Class MainWindow
             Case Is = "Edit"
 
                 Dim ConfigDataSet As ConfigDataSet = CType(Me.FindResource("ConfigDataSet"), ConfigDataSet)
-                Dim ConfgDataSetTimerTableAdapter As New ConfigDataSetTableAdapters.TimerTableAdapter
+                Dim ConfigDataSetTimerTableAdapter As New ConfigDataSetTableAdapters.TimerTableAdapter
 
                 ' Still the row loaded by ModificaTimer, because the grid is disabled while the
                 ' edit panel is open.
@@ -580,8 +580,8 @@ Class MainWindow
                 Dim ID_Timer As Integer = Timer.Row.ItemArray(0).ToString
 
                 Try
-                    ConfgDataSetTimerTableAdapter.ModificaTimer(Me.Txt_Relatore.Text, Me.Txt_Ore.Text, Me.Txt_Minuti.Text, Me.Txt_Secondi.Text, ID_Timer)
-                    ConfgDataSetTimerTableAdapter.TimerCorrenti_Fill(ConfigDataSet.Timer, Timer.Row.ItemArray(1))
+                    ConfigDataSetTimerTableAdapter.ModificaTimer(Me.Txt_Relatore.Text, Me.Txt_Ore.Text, Me.Txt_Minuti.Text, Me.Txt_Secondi.Text, ID_Timer)
+                    ConfigDataSetTimerTableAdapter.TimerCorrenti_Fill(ConfigDataSet.Timer, Timer.Row.ItemArray(1))
                     Me.Txt_Relatore.Text = ""
                     Me.Txt_Ore.Text = ""
                     Me.Txt_Minuti.Text = ""
