@@ -171,7 +171,7 @@ Class MainWindow
         Me.DropDownScreen_Provider.Items.Clear()
 
         For Each Screen In System.Windows.Forms.Screen.AllScreens
-            Me.DropDownScreen_Provider.Items.Add(Screen.DeviceName.ToString())
+            Me.DropDownScreen_Provider.Items.Add(Screen.DeviceName)
         Next
 
         ' FirstLaunch defaults to "True" when the key is absent, so a fresh installation takes
@@ -408,7 +408,7 @@ Class MainWindow
             Dim EventiViewSource As System.Windows.Data.CollectionViewSource = CType(Me.FindResource("EventiViewSource"), System.Windows.Data.CollectionViewSource)
             EventiViewSource.View.MoveCurrentToLast()
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -432,7 +432,7 @@ Class MainWindow
             ' Deleting the first event sets -1, leaving nothing selected.
             Me.EventiComboBox.SelectedIndex = Sel - 1
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -461,7 +461,7 @@ Class MainWindow
             ' event selected.
             Me.EventiComboBox.SelectedIndex = Sel
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -842,12 +842,12 @@ Class MainWindow
     ''' </summary>
     Sub AvanzamentoAnteprima(Ore As String, Minuti As String, Secondi As String, OraAttuale As String, Colore As String)
 
-        Me.Digit_Ore_D.MostraNumero(Ore.ToString.Substring(0, 1), Colore)
-        Me.Digit_Ore_U.MostraNumero(Ore.ToString.Substring(1, 1), Colore)
-        Me.Digit_Minuti_D.MostraNumero(Minuti.ToString.Substring(0, 1), Colore)
-        Me.Digit_Minuti_U.MostraNumero(Minuti.ToString.Substring(1, 1), Colore)
-        Me.Digit_Secondi_D.MostraNumero(Secondi.ToString.Substring(0, 1), Colore)
-        Me.Digit_Secondi_U.MostraNumero(Secondi.ToString.Substring(1, 1), Colore)
+        Me.Digit_Ore_D.MostraNumero(Ore.Substring(0, 1), Colore)
+        Me.Digit_Ore_U.MostraNumero(Ore.Substring(1, 1), Colore)
+        Me.Digit_Minuti_D.MostraNumero(Minuti.Substring(0, 1), Colore)
+        Me.Digit_Minuti_U.MostraNumero(Minuti.Substring(1, 1), Colore)
+        Me.Digit_Secondi_D.MostraNumero(Secondi.Substring(0, 1), Colore)
+        Me.Digit_Secondi_U.MostraNumero(Secondi.Substring(1, 1), Colore)
         Me.Lbl_OraAttuale.Content = OraAttuale
         Select Case Colore
             Case Is = "Rosso"
@@ -1048,14 +1048,14 @@ Class MainWindow
     Public Sub AvanzamentoTimer(Ore As String, Minuti As String, Secondi As String, OraAttuale As String, Colore As String)
         If Me.CountDownWindow.IsLoaded = True Then
 
-            Me.CountDownWindow.Digit_Ore_D.MostraNumero(Ore.ToString.Substring(0, 1), Colore)
-            Me.CountDownWindow.Digit_Ore_U.MostraNumero(Ore.ToString.Substring(1, 1), Colore)
+            Me.CountDownWindow.Digit_Ore_D.MostraNumero(Ore.Substring(0, 1), Colore)
+            Me.CountDownWindow.Digit_Ore_U.MostraNumero(Ore.Substring(1, 1), Colore)
 
-            Me.CountDownWindow.Digit_Minuti_D.MostraNumero(Minuti.ToString.Substring(0, 1), Colore)
-            Me.CountDownWindow.Digit_Minuti_U.MostraNumero(Minuti.ToString.Substring(1, 1), Colore)
+            Me.CountDownWindow.Digit_Minuti_D.MostraNumero(Minuti.Substring(0, 1), Colore)
+            Me.CountDownWindow.Digit_Minuti_U.MostraNumero(Minuti.Substring(1, 1), Colore)
 
-            Me.CountDownWindow.Digit_Secondi_D.MostraNumero(Secondi.ToString.Substring(0, 1), Colore)
-            Me.CountDownWindow.Digit_Secondi_U.MostraNumero(Secondi.ToString.Substring(1, 1), Colore)
+            Me.CountDownWindow.Digit_Secondi_D.MostraNumero(Secondi.Substring(0, 1), Colore)
+            Me.CountDownWindow.Digit_Secondi_U.MostraNumero(Secondi.Substring(1, 1), Colore)
 
             Me.CountDownWindow.Lbl_OraAttuale.Text = OraAttuale
             Select Case Colore
