@@ -3,8 +3,8 @@ Imports Xunit
 
 Public Class ConfigDataSetTests
 
-    ' Jobs 7 to 9 and 11 read a timer row by position: 0 Id, 1 Evento, 2 Nome, 3 Ore, 4 Minuti,
-    ' 5 Secondi, whatever order TimerCorrenti_Fill's query gives its columns in.
+    ' Editing, moving and starting a timer read its row by position: 0 Id, 1 Evento, 2 Nome,
+    ' 3 Ore, 4 Minuti, 5 Secondi, whatever order TimerCorrenti_Fill's query gives its columns in.
     <Fact>
     Public Sub Timer_rows_keep_the_positions_MainWindow_reads()
         Dim Query As New DataTable

@@ -3,7 +3,7 @@ Imports Xunit
 
 Public Class GestioneTests
 
-    ' Job 11: the countdown draws each part as two characters, tens then units.
+    ' The countdown draws each part as two characters, tens then units.
     <Fact>
     Public Sub Countdown_splits_seconds_into_two_character_parts()
         Assert.Equal({"01", "02", "05"}, {Gestione.Ore(3725), Gestione.Minuti(3725), Gestione.Secondi(3725)})
